@@ -1,0 +1,51 @@
+Partial Class frmCalc
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctlPagesAlgoritm As System.Windows.Forms.TabControl
+    Friend WithEvents ctlPageAlgoritm1 As System.Windows.Forms.TabPage
+    Friend WithEvents ctlPageAlgoritm2 As System.Windows.Forms.TabPage
+    Friend WithEvents ctlALG1_GrpBase As System.Windows.Forms.GroupBox
+    Friend WithEvents ctlALG1_RB_Other As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG1_RB_Velvet As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG1_RB_IceBlade As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG1_RB_Traditional As System.Windows.Forms.RadioButton
+    Friend WithEvents lblALG1_ADinBASE_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_VGinBASE_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_PGinBASE_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG1_ADinBASE As System.Windows.Forms.ComboBox
+    Friend WithEvents ctlALG1_VGinBASE As System.Windows.Forms.ComboBox
+    Friend WithEvents ctlALG1_PGinBASE As System.Windows.Forms.ComboBox
+    Friend WithEvents lblALG1_ADinBASE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_VGinBASE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_PGinBASE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_NICinBASE_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG1_NICinBASE As System.Windows.Forms.ComboBox
+    Friend WithEvents lblALG1_NICinBASE As System.Windows.Forms.Label
+    Friend WithEvents ctlALG1_Price As System.Windows.Forms.GroupBox
+    Friend WithEvents ctlALG1_AR_PRICE As System.Windows.Forms.TextBox
+    Friend WithEvents ctlALG1_AR_VOL As System.Windows.Forms.TextBox
+    Friend WithEvents lblALG1_AR_PRICE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_AR_VOL_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG1_BASE_PRICE As System.Windows.Forms.TextBox
+    Friend WithEvents ctlALG1_BASE_VOL As System.Windows.Forms.TextBox
+    Friend WithEvents lblALG1_BASE_PRICE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_BASE_VOL_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG1_PG_PRICE As System.Windows.Forms.TextBox
+    Friend WithEvents ctlALG1_PG_VOL As System.Windows.Forms.TextBox
+    Friend WithEvents lblALG1_PG_PRICE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_PG_VOL_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG1_VG_PRICE As System.Windows.Forms.TextBox
+    Friend WithEvents ctlALG1_VG_VOL As System.Windows.Forms.TextBox
+    Friend WithEvents lblALG1_VG_PRICE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_VG_VOL_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_AR_VOL As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_AD_VOL As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_VG_VOL As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_PG_VOL As System.Windows.Forms.Label
+    Friend WithEvents ctlALG1_AD_PRICE As System.Windows.Forms.TextBox
+    Friend WithEvents ctlALG1_AD_VOL As System.Windows.Forms.TextBox
+    Friend WithEvents lblALG1_BASE_VOL As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_AD_PRICE As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_AD_VOL_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG1_DAYS_suff As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmCalc
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctlALG2_AR_PRICE As System.Windows.Forms.TextBox
+    Friend WithEvents ctlALG2_AR_VOL As System.Windows.Forms.TextBox
+    Friend WithEvents lblALG2_AR_PRICE As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_AR_VOL_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_AR_VOL As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_BASE2_VOL As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_BASE1_VOL As System.Windows.Forms.Label
+    Friend WithEvents ctlALG2_GrpBase2 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblALG2_NICinBASE2_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG2_NICinBASE2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblALG2_NICinBASE2 As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_ADinBASE2_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_VGinBASE2_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_PGinBASE2_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG2_ADinBASE2 As System.Windows.Forms.ComboBox
+    Friend WithEvents ctlALG2_VGinBASE2 As System.Windows.Forms.ComboBox
+    Friend WithEvents ctlALG2_PGinBASE2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblALG2_ADinBASE2 As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_VGinBASE2 As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_PGinBASE2 As System.Windows.Forms.Label
+    Friend WithEvents ctlALG2_RB_Other2 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG2_RB_Velvet2 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG2_RB_IceBlade2 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG2_RB_Traditional2 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG2_GrpBase1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblALG2_NICinBASE1_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG2_NICinBASE1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblALG2_NICinBASE1 As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_ADinBASE1_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_VGinBASE1_suff As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_PGinBASE1_suff As System.Windows.Forms.Label
+    Friend WithEvents ctlALG2_ADinBASE1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ctlALG2_VGinBASE1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ctlALG2_PGinBASE1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblALG2_ADinBASE1 As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_VGinBASE1 As System.Windows.Forms.Label
+    Friend WithEvents lblALG2_PGinBASE1 As System.Windows.Forms.Label
+    Friend WithEvents ctlALG2_RB_Other1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG2_RB_Velvet1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG2_RB_IceBlade1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlALG2_RB_Traditional1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ctlGLASS As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents Label133 As System.Windows.Forms.Label
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents Label136 As System.Windows.Forms.Label
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+End Class
