@@ -160,12 +160,12 @@ aa:     CalcMe()
 
     End Sub
 
-    Private Sub frmCalc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmCalc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Settings are saved on every close, so the next start sees the values as they were at
         ' closing.
         INI_SaveToFile()
     End Sub
-    Private Sub frmCalc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmCalc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' This is set before loading, so the first manual edit after start is rebalanced.
         blTypeChangeManual = True
         INI_LoadFromFile()

@@ -80,7 +80,7 @@ Partial Public Class frmCalc
         Me.Controls.Add(Me.ctlLanguage)
         Me.Controls.Add(Me.lblLanguage)
         Me.Controls.Add(Me.Label240)
-        Me.Controls.Add(Me.ctlLink_Svoemesto)
+        Me.Controls.Add(Me.ctlLink_Zensazo)
         Me.Controls.Add(Me.Label239)
         Me.Controls.Add(Me.ctlLink_eCig)
         Me.Controls.Add(Me.Label238)

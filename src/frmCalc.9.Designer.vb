@@ -43,7 +43,7 @@ Partial Class frmCalc
     Friend WithEvents Label238 As System.Windows.Forms.Label
     Friend WithEvents ctlLink_eCig As System.Windows.Forms.LinkLabel
     Friend WithEvents Label239 As System.Windows.Forms.Label
-    Friend WithEvents ctlLink_Svoemesto As System.Windows.Forms.LinkLabel
+    Friend WithEvents ctlLink_Zensazo As System.Windows.Forms.LinkLabel
     Friend WithEvents Label240 As System.Windows.Forms.Label
     Friend WithEvents ctlLanguage As System.Windows.Forms.ComboBox
     Friend WithEvents lblLanguage As System.Windows.Forms.Label
