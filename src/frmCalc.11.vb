@@ -376,16 +376,13 @@ Partial Public Class frmCalc
         With FileSaveDialog
             .Filter = "garviRio templates (*.garviRio)|*.garviRio"
             .FilterIndex = 1
-            ' Restoring the directory matters here because strFileName has no folder. FileCopy
-            ' resolves it against the current directory, which the dialog could otherwise leave
-            ' elsewhere.
             .RestoreDirectory = True
             If .ShowDialog() = DialogResult.OK Then
                 strSaveName = .FileName
                 ' Settings are written first so the copied template holds the current values
                 ' rather than those of an earlier save.
                 INI_SaveToFile()
-                FileCopy(strFileName, strSaveName)
+                FileCopy(strFileName2, strSaveName)
             End If
         End With
     End Sub
@@ -401,14 +398,12 @@ Partial Public Class frmCalc
         With FileLoadDialog
             .Filter = "garviRio templates (*.garviRio)|*.garviRio"
             .FilterIndex = 1
-            ' Restoring the directory keeps the folder-less strFileName pointing at the same place
-            ' as on save.
             .RestoreDirectory = True
             If .ShowDialog() = DialogResult.OK Then
                 strLoadName = .FileName
-                ' The chosen template replaces the file named strFileName before INI_LoadFromFile
+                ' The chosen template replaces the settings file strFileName2 before INI_LoadFromFile
                 ' runs. CalcMe follows so the results match the loaded inputs.
-                FileCopy(strLoadName, strFileName)
+                FileCopy(strLoadName, strFileName2)
                 INI_LoadFromFile()
                 CalcMe()
             End If
