@@ -33,15 +33,15 @@ Partial Public Class frmCalc
     End Function
 
     ''' <summary>
-    ''' Returns the text after the last "\". For example, "C:\tools\calc.exe" gives "calc.exe".
-    ''' Input with no "\" is returned whole, and input ending in "\" gives "".
+    ''' Returns the text after the last "\" or "/". For example, "C:\tools\calc.exe" gives "calc.exe".
+    ''' Input with neither is returned whole, and input ending in one gives "".
     ''' </summary>
     Public Function GetFromString_FileName(ByVal strFileNameAndFolder As String) As String
         Dim i As Long
         Dim s1 As String
         s1 = ""
         For i = 1 To Len(strFileNameAndFolder)
-            If Mid$(strFileNameAndFolder, Len(strFileNameAndFolder) - i + 1, 1) <> "\" Then
+            If InStr("\/", Mid$(strFileNameAndFolder, Len(strFileNameAndFolder) - i + 1, 1)) = 0 Then
                 s1 = Mid$(strFileNameAndFolder, Len(strFileNameAndFolder) - i + 1, 1) & s1
             Else
                 Exit For
@@ -51,16 +51,16 @@ Partial Public Class frmCalc
     End Function
 
     ''' <summary>
-    ''' Returns the text before the last "\", without the backslash. For example,
-    ''' "C:\tools\calc.exe" gives "C:\tools", and "C:\calc.exe" gives "C:". Input with no "\" gives
-    ''' "".
+    ''' Returns the text before the last "\" or "/", without the separator. For example,
+    ''' "C:\tools\calc.exe" gives "C:\tools", and "C:\calc.exe" gives "C:". Input with neither
+    ''' gives "".
     ''' </summary>
     Public Function GetFromString_FileFolder(ByVal strFileNameAndFolder As String) As String
         Dim i As Long
         Dim s1 As String, s2 As String
         s1 = "" : s2 = ""
         For i = 1 To Len(strFileNameAndFolder)
-            If Mid$(strFileNameAndFolder, Len(strFileNameAndFolder) - i + 1, 1) = "\" Then
+            If InStr("\/", Mid$(strFileNameAndFolder, Len(strFileNameAndFolder) - i + 1, 1)) > 0 Then
                 s2 = Mid$(strFileNameAndFolder, 1, Len(strFileNameAndFolder) - i)
                 Exit For
             End If

@@ -4,7 +4,7 @@
  * small library does their INI file work for the settings file and the templates.
  * Built as libkernel32.so beside garviRio.exe, where Mono looks for "kernel32".
  *
- * A path may come with "\" separators ("\/dir/garviRio.ini"); they are taken as "/".
+ * A path may hold "\" separators ("/dir\garviRio.ini"); they are taken as "/".
  * Sections and keys match without regard to case, as on Windows.
  */
 #include <stdio.h>

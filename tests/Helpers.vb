@@ -26,4 +26,18 @@ Module Helpers
     Sub LeaveField(ctl As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
     End Sub
+
+    ''' <summary>Answers the next file dialog with this name, as a user types it and presses Save or Open.</summary>
+    Sub AnswerFileDialog(fileName As String)
+        Dim timer As New Timer() With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(form) TypeOf form IsNot frmCalc)
+                If dialog Is Nothing Then Return
+                timer.Dispose()
+                dialog.ActiveControl.Text = fileName
+                dialog.AcceptButton.PerformClick()
+            End Sub
+        timer.Start()
+    End Sub
 End Module
