@@ -319,7 +319,7 @@ Partial Public Class frmCalc
             ' an empty list it becomes the only entry.
             strList = strList & ctl.Text
             strList = SortList(strList, ";")
-            If Mid(strList, Len(strList) - 1, 1) <> ";" Then strList = strList & ";"
+            If Mid(strList, Len(strList), 1) <> ";" Then strList = strList & ";"
             ' Items are cleared and re-added from the sorted string rather than inserted, so their
             ' order always follows SortList.
             ctl.Items.Clear()
@@ -351,7 +351,7 @@ Partial Public Class frmCalc
             ' The loop's trailing ";" is dropped here because SortList appends its own.
             If Len(strList) <> 0 Then strList = Mid(strList, 1, Len(strList) - 1)
             strList = SortList(strList, ";")
-            If Mid(strList, Len(strList) - 1, 1) <> ";" Then strList = strList & ";"
+            If Mid(strList, Len(strList), 1) <> ";" Then strList = strList & ";"
             ctl.Items.Clear()
             Dim intLength As Integer = StrUtils_GetCountSubStrings(strList, ";", 1)
             For i As Integer = 1 To intLength
