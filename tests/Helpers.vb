@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Starts frmCalc as the program does (created, shown, so Load runs) and acts on it as a user would.
 ''' </summary>
@@ -24,7 +22,7 @@ Module Helpers
 
     ''' <summary>Focus leaves the control: raises its Leave event.</summary>
     Sub LeaveField(ctl As Control)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Answers the next file dialog with this name, as a user types it and presses Save or Open.</summary>
