@@ -164,7 +164,7 @@ Partial Public Class frmCalc
         If blLoadINI Then Exit Sub
         ' Turns a typed point into a comma, so both keys give the same separator. Assigning Text
         ' here raises TextChanged again.
-        ctlALG1_AD_PRICE.Text = Replace(ctlALG1_AD_PRICE.Text, ".", ",")
+        ctlALG1_AD_PRICE.Text = ctlALG1_AD_PRICE.Text.Replace(".", ",")
         ' Incomplete input such as "" or "-" is left alone and does not trigger a recalculation.
         If Not IsNumeric(ctlALG1_AD_PRICE.Text) Then Exit Sub
         CalcMe()
@@ -178,7 +178,7 @@ Partial Public Class frmCalc
 
     Private Sub ctlALG1_AD_VOL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_AD_VOL.TextChanged
         If blLoadINI Then Exit Sub
-        ctlALG1_AD_VOL.Text = Replace(ctlALG1_AD_VOL.Text, ".", ",")
+        ctlALG1_AD_VOL.Text = ctlALG1_AD_VOL.Text.Replace(".", ",")
         If Not IsNumeric(ctlALG1_AD_VOL.Text) Then Exit Sub
         CalcMe()
     End Sub
@@ -279,7 +279,7 @@ Partial Public Class frmCalc
 
     Private Sub ctlALG1_AR_PRICE_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_AR_PRICE.TextChanged
         If blLoadINI Then Exit Sub
-        ctlALG1_AR_PRICE.Text = Replace(ctlALG1_AR_PRICE.Text, ".", ",")
+        ctlALG1_AR_PRICE.Text = ctlALG1_AR_PRICE.Text.Replace(".", ",")
         If Not IsNumeric(ctlALG1_AR_PRICE.Text) Then Exit Sub
         CalcMe()
     End Sub
@@ -290,7 +290,7 @@ Partial Public Class frmCalc
 
     Private Sub ctlALG1_AR_VOL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_AR_VOL.TextChanged
         If blLoadINI Then Exit Sub
-        ctlALG1_AR_VOL.Text = Replace(ctlALG1_AR_VOL.Text, ".", ",")
+        ctlALG1_AR_VOL.Text = ctlALG1_AR_VOL.Text.Replace(".", ",")
         If Not IsNumeric(ctlALG1_AR_VOL.Text) Then Exit Sub
         CalcMe()
     End Sub

@@ -75,7 +75,7 @@ Partial Public Class frmCalc
                                               ByVal e As System.EventArgs) _
                                              Handles ctlALG1_BASE_PRICE.TextChanged
       If blLoadINI Then Exit Sub
-      ctlALG1_BASE_PRICE.Text = Replace(ctlALG1_BASE_PRICE.Text, ".", ",")
+      ctlALG1_BASE_PRICE.Text = ctlALG1_BASE_PRICE.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG1_BASE_PRICE.Text) Then Exit Sub
       CalcMe()
    End Sub
@@ -98,7 +98,7 @@ Partial Public Class frmCalc
 
       If blLoadINI Then Exit Sub
      
-      ctlALG1_BASE_VOL.Text = Replace(ctlALG1_BASE_VOL.Text, ".", ",")
+      ctlALG1_BASE_VOL.Text = ctlALG1_BASE_VOL.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG1_BASE_VOL.Text) Then Exit Sub
       CalcMe()
    End Sub
@@ -252,7 +252,7 @@ Partial Public Class frmCalc
                                            Handles ctlALG1_PG_PRICE.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG1_PG_PRICE.Text = Replace(ctlALG1_PG_PRICE.Text, ".", ",")
+      ctlALG1_PG_PRICE.Text = ctlALG1_PG_PRICE.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG1_PG_PRICE.Text) Then Exit Sub
       CalcMe()
 
@@ -271,7 +271,7 @@ Partial Public Class frmCalc
                                          Handles ctlALG1_PG_VOL.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG1_PG_VOL.Text = Replace(ctlALG1_PG_VOL.Text, ".", ",")
+      ctlALG1_PG_VOL.Text = ctlALG1_PG_VOL.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG1_PG_VOL.Text) Then Exit Sub
 
       CalcMe()
@@ -290,7 +290,7 @@ Partial Public Class frmCalc
                                            Handles ctlALG1_VG_PRICE.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG1_VG_PRICE.Text = Replace(ctlALG1_VG_PRICE.Text, ".", ",")
+      ctlALG1_VG_PRICE.Text = ctlALG1_VG_PRICE.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG1_VG_PRICE.Text) Then Exit Sub
 
       CalcMe()
@@ -308,7 +308,7 @@ Partial Public Class frmCalc
                                          Handles ctlALG1_VG_VOL.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG1_VG_VOL.Text = Replace(ctlALG1_VG_VOL.Text, ".", ",")
+      ctlALG1_VG_VOL.Text = ctlALG1_VG_VOL.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG1_VG_VOL.Text) Then Exit Sub
 
       CalcMe()
@@ -459,7 +459,7 @@ Partial Public Class frmCalc
                                            Handles ctlALG2_AR_PRICE.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG2_AR_PRICE.Text = Replace(ctlALG2_AR_PRICE.Text, ".", ",")
+      ctlALG2_AR_PRICE.Text = ctlALG2_AR_PRICE.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG2_AR_PRICE.Text) Then Exit Sub
 
       CalcMe()
@@ -478,7 +478,7 @@ Partial Public Class frmCalc
                                          Handles ctlALG2_AR_VOL.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG2_AR_VOL.Text = Replace(ctlALG2_AR_VOL.Text, ".", ",")
+      ctlALG2_AR_VOL.Text = ctlALG2_AR_VOL.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG2_AR_VOL.Text) Then Exit Sub
 
       CalcMe()
@@ -517,7 +517,7 @@ Partial Public Class frmCalc
                                               Handles ctlALG2_BASE1_PRICE.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG2_BASE1_PRICE.Text = Replace(ctlALG2_BASE1_PRICE.Text, ".", ",")
+      ctlALG2_BASE1_PRICE.Text = ctlALG2_BASE1_PRICE.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG2_BASE1_PRICE.Text) Then Exit Sub
 
       CalcMe()
@@ -537,7 +537,7 @@ Partial Public Class frmCalc
                                             Handles ctlALG2_BASE1_VOL.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG2_BASE1_VOL.Text = Replace(ctlALG2_BASE1_VOL.Text, ".", ",")
+      ctlALG2_BASE1_VOL.Text = ctlALG2_BASE1_VOL.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG2_BASE1_VOL.Text) Then Exit Sub
 
       CalcMe()
@@ -556,7 +556,7 @@ Partial Public Class frmCalc
                                               Handles ctlALG2_BASE2_PRICE.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG2_BASE2_PRICE.Text = Replace(ctlALG2_BASE2_PRICE.Text, ".", ",")
+      ctlALG2_BASE2_PRICE.Text = ctlALG2_BASE2_PRICE.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG2_BASE2_PRICE.Text) Then Exit Sub
 
       CalcMe()
@@ -576,7 +576,7 @@ Partial Public Class frmCalc
                                             Handles ctlALG2_BASE2_VOL.TextChanged
 
       If blLoadINI Then Exit Sub
-      ctlALG2_BASE2_VOL.Text = Replace(ctlALG2_BASE2_VOL.Text, ".", ",")
+      ctlALG2_BASE2_VOL.Text = ctlALG2_BASE2_VOL.Text.Replace(".", ",")
       If Not IsNumeric(ctlALG2_BASE2_VOL.Text) Then Exit Sub
 
       CalcMe()

@@ -98,6 +98,19 @@ Public Class InputTests
     End Sub
 
     <Fact>
+    Sub Defaults_EmptiedPriceAndVolumeBoxes_ComeBackOnLeave_AndRecalculate()
+        Using f = StartForm()
+            f.ctlALG1_BASE_PRICE.Text = ""
+            LeaveField(f.ctlALG1_BASE_PRICE)
+            Assert.Equal({"0", "0,00"}, Shown(f.ctlALG1_BASE_PRICE, f.ctlALG1_BASE_RUB))
+            f.ctlPagesAlgoritm.SelectedIndex = 1
+            f.ctlALG2_BASE1_VOL.Text = ""
+            LeaveField(f.ctlALG2_BASE1_VOL)
+            Assert.Equal({"1", "4 150,00"}, Shown(f.ctlALG2_BASE1_VOL, f.ctlALG2_BASE1_RUB))
+        End Using
+    End Sub
+
+    <Fact>
     Sub Lists_PlusAddsOnceInOrder_MinusRemoves()
         Using f = StartForm()
             Dim list = f.ctlALG1_NICinBASE
