@@ -162,8 +162,8 @@ Partial Public Class frmCalc
 
     Private Sub ctlALG1_AD_PRICE_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_AD_PRICE.TextChanged
         If blLoadINI Then Exit Sub
-        ' Turns a typed point into a comma, so both keys give the same separator. Assigning Text
-        ' here raises TextChanged again.
+        ' Turns a typed point into a comma, so both keys give the same separator. Assigning a
+        ' changed Text here raises TextChanged once more; an unchanged one raises nothing.
         ctlALG1_AD_PRICE.Text = ctlALG1_AD_PRICE.Text.Replace(".", ",")
         ' Incomplete input such as "" or "-" is left alone and does not trigger a recalculation.
         If Not IsNumeric(ctlALG1_AD_PRICE.Text) Then Exit Sub
