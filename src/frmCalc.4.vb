@@ -24,9 +24,9 @@ Partial Public Class frmCalc
         ' copies at most Len(strTemp) characters. A key that is present but empty returns 0 and so
         ' yields DefaultValue, the same as a missing key.
         If GetPrivateProfileString(Section, Key, strStr, strTemp, Len(strTemp), fFileName) > 0 Then
-            ' Trim$ removes the unused padding after the value, but it also removes any leading or
-            ' trailing spaces that were stored in the value itself.
-            INI_GetValue = Trim$(strTemp)
+            ' The call ends the value with a null character, and the padding after it goes with it.
+            ' Trim$ also removes any leading or trailing spaces that were stored in the value itself.
+            INI_GetValue = Trim$(Split(strTemp, vbNullChar)(0))
         Else
             INI_GetValue = DefaultValue
         End If

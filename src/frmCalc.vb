@@ -114,7 +114,7 @@ Partial Public Class frmCalc
     ''' directory, not the program folder, so callers need a full path. A nonzero result means the
     ''' write succeeded.
     ''' </summary>
-    Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Long
+    Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
     ''' <summary>
     ''' The text comes back in lpReturnedString, not as the result, so the string passed in must
     ''' already hold at least nSize characters, for example Space(256) with nSize 256. The caller
@@ -123,5 +123,5 @@ Partial Public Class frmCalc
     ''' copied instead. A stored value longer than nSize - 1 is cut to nSize - 1 characters, and the
     ''' result then equals nSize - 1, so a result of exactly nSize - 1 may mean the value was cut.
     ''' </summary>
-    Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Long
+    Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 End Class

@@ -83,7 +83,7 @@ static const char *find_key(const char *text, const char *section, const char *k
     return found;
 }
 
-long WritePrivateProfileStringA(const char *section, const char *key, const char *value, const char *path)
+int WritePrivateProfileStringA(const char *section, const char *key, const char *value, const char *path)
 {
     char *text = read_all(path), *p = unix_path(path);
     const char *end, *line = find_key(text, section, key, &end);
@@ -117,11 +117,10 @@ long WritePrivateProfileStringA(const char *section, const char *key, const char
 }
 
 /*
- * Copies the stored value, or lpDefault, and returns its length, at most nSize - 1.
- * No terminator is written after the text: the caller's buffer is already padded with spaces
- * and ends in one, and Mono hands the whole buffer back, so a NUL would stay in the trimmed text.
+ * Copies the stored value, or lpDefault, with a terminating NUL and returns its length, at most
+ * nSize - 1.
  */
-long GetPrivateProfileStringA(const char *section, const char *key, const char *def, char *ret, int size, const char *path)
+int GetPrivateProfileStringA(const char *section, const char *key, const char *def, char *ret, int size, const char *path)
 {
     char *text = read_all(path);
     const char *end, *line = find_key(text, section, key, &end);
@@ -132,6 +131,8 @@ long GetPrivateProfileStringA(const char *section, const char *key, const char *
     else if (n > (size_t)size - 1)
         n = size - 1;
     memcpy(ret, value, n);
+    if (size > 0)
+        ret[n] = 0;
     free(text);
-    return (long)n;
+    return (int)n;
 }

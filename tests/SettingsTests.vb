@@ -20,6 +20,10 @@ Public Class SettingsTests
             Assert.Equal({"Language:", "Base liquid:", "$", "$"}, Shown(f.lblLanguage, f.lblALG1_BASEtoOUTml, f.lblALG1_BASE_PRICE, f.lblALG2_TOTAL_RUB))
             ' 12 mg/ml from a 24 mg/ml base in 25 ml.
             Assert.Equal({"12,50", "25,00", "12,00"}, Shown(f.ctlALG1_BASEtoOUTml, f.ctlALG1_TOTAL_ML, f.ctlNICinOUT))
+            ' A restored value, the last one too, is removed like any other.
+            f.ctlALG1_VOLinNEED.Text = "100"
+            f.ctlALG1_VOLinNEED_del.PerformClick()
+            Assert.Equal({"6", "10", "20", "25", "30", "60"}, f.ctlALG1_VOLinNEED.Items.Cast(Of String)())
         End Using
     End Sub
 
