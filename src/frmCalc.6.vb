@@ -147,11 +147,11 @@ Partial Public Class frmCalc
                 ElseIf auxEXC < 0 Then
                     'если используется ВГ
                     If VGinNEED > 0 Then
-                        VGneed2 += auxEXC
-                        VGneed += auxEXC
+                        VGneed2 -= auxEXC
+                        VGneed -= auxEXC
                     ElseIf PrinNEED > 0 Then
-                        GLYCERINneed2 += auxEXC
-                        GLYCERINneed += auxEXC
+                        GLYCERINneed2 -= auxEXC
+                        GLYCERINneed -= auxEXC
                     End If
                 End If
 
@@ -386,6 +386,8 @@ ClearAlg1:
                 End If
                 'из объема конечного продукта вычитаем объем добавки, для дальнейших расчетов
                 NICinNEED = NICinNEED * VOLinNEED / (VOLinNEED - AdditivesRASL)
+                ' Raised this way, the target may reach the stronger base, and the mix cannot be made.
+                If (NICinNEED >= NICinBASE1) And (NICinNEED >= NICinBASE2) Then GoTo ClearAlg2
 
 
                 Dim Base1 As Double = 1

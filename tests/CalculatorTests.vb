@@ -72,6 +72,20 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Sub Algorithm1_SharesBelow100_AreMadeUpWithVG()
+        Using f = StartForm()
+            f.Close()
+        End Using
+        ' Target PG 30, VG 30 and flavour 5, as a settings file or template may hold them.
+        Dim lines = IO.File.ReadAllLines(SettingsFile())
+        IO.File.WriteAllLines(SettingsFile(), lines.Select(Function(l) If(l = "ctlALG1_PGinNEED=65", "ctlALG1_PGinNEED=30", l)))
+        Using f = StartForm(keepSettings:=True)
+            Assert.Equal({"0,25", "4,25", "10,00"}, Shown(f.ctlALG1_PGtoOUTml, f.ctlALG1_VGtoOUTml, f.ctlALG1_TOTAL_ML))
+            Assert.Equal({"10,00", "18,00", "60,00"}, Shown(f.ctlVOLinOUT, f.ctlNICinOUT, f.ctlVGinOUT))
+        End Using
+    End Sub
+
+    <Fact>
     Sub Algorithm2_Defaults_GiveTheWorkedFigures()
         Using f = StartForm()
             f.ctlPagesAlgoritm.SelectedIndex = 1
@@ -97,6 +111,9 @@ Public Class CalculatorTests
             f.ctlALG2_NICinBASE2.Text = "36"
             f.ctlALG2_NICinNEED.Text = "18"
             Assert.Equal({"4,50", "5,00"}, Shown(f.ctlALG2_BASE1toOUTml, f.ctlALG2_BASE2toOUTml))
+            ' With 5 % flavour, 35 in the batch needs 36,84 from the bases, above both.
+            f.ctlALG2_NICinNEED.Text = "35"
+            Assert.Equal({"---", "---"}, Shown(f.ctlALG2_BASE1toOUTml, f.ctlALG2_BASE2toOUTml))
         End Using
     End Sub
 
