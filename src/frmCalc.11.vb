@@ -332,7 +332,8 @@ Partial Public Class frmCalc
 
     ''' <summary>
     ''' Removes every item whose text equals the box's current text, then re-sorts the rest. Nothing
-    ''' changes when no item matches.
+    ''' changes when no item matches, or when it is the only item: every list keeps at least one,
+    ''' as INI_SaveToFile and INI_LoadFromFile need.
     ''' </summary>
     Private Sub DelFromList(ByRef ctl)
         Dim ctlItem
@@ -347,7 +348,7 @@ Partial Public Class frmCalc
             End If
         Next
 
-        If Key = True Then
+        If Key = True And strList <> "" Then
             ' The loop's trailing ";" is dropped here because SortList appends its own.
             If Len(strList) <> 0 Then strList = Mid(strList, 1, Len(strList) - 1)
             strList = SortList(strList, ";")

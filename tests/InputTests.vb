@@ -138,6 +138,19 @@ Public Class InputTests
     End Sub
 
     <Fact>
+    Sub Lists_TheOnlyItemStays_AndIsSavedOnClose()
+        Using f = StartForm()
+            For Each value In {"6", "10", "20", "30", "60", "100"}
+                f.ctlALG1_VOLinNEED.Text = value
+                f.ctlALG1_VOLinNEED_del.PerformClick()
+            Next
+            Assert.Equal({"100"}, f.ctlALG1_VOLinNEED.Items.Cast(Of String)())
+            f.Close()
+        End Using
+        Assert.Equal("ctlALG1_VOLinNEED=100", IO.File.ReadAllLines(SettingsFile()).Last(Function(l) l.StartsWith("ctlALG1_VOLinNEED=")))
+    End Sub
+
+    <Fact>
     Sub Language_EnglishOrRussianCaptions()
         Using f = StartForm()
             f.ctlLanguage.Text = "English"
