@@ -1,6 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-
-
 Partial Public Class frmCalc
 	Inherits System.Windows.Forms.Form
 
@@ -12,15 +9,14 @@ Partial Public Class frmCalc
     ''' outputs.
     ''' </summary>
     Private Sub CalcMe()
-        Dim GLYCERINneed As Double
-        Dim GLYCERINneed2 As Double
+        Dim PGneed As Double
+        Dim PGneed2 As Double
         Dim VGneed As Double
         Dim VGneed2 As Double
-        Dim AdditivesNEED As Double
-        Dim AdditivesNEED2 As Double
-        Dim AdditivesRASL As Double
-        Dim AdditivesTOT As Double
-        Dim AdditinNEEDreal As Double
+        Dim ADneed As Double
+        Dim ADneed2 As Double
+        Dim ARneed As Double
+        Dim ARinNEEDreal As Double
 
         Select Case ctlPagesAlgoritm.SelectedIndex
             Case 0  'Обычный разбеленный набор (Algoritm 1)
@@ -79,17 +75,17 @@ Partial Public Class frmCalc
 
                 If NICinNEED <= 0 Then
                     VOLofBASE = 0
-                    GLYCERINneed = 0
+                    PGneed = 0
                     VGneed = 0
-                    AdditivesNEED = 0
+                    ADneed = 0
                 Else
                     ' Base volume scales with the strength ratio. Example: base 18, target 6, 30
                     ' ml gives 6 / 18 * 30 = 10 ml of base. With a 50% share in the base, 5 ml of
                     ' that share then comes from the base.
                     VOLofBASE = NICinNEED / NICinBASE * VOLinNEED
-                    GLYCERINneed = VOLofBASE * PrinBASE / 100
+                    PGneed = VOLofBASE * PrinBASE / 100
                     VGneed = VOLofBASE * VGinBASE / 100
-                    AdditivesNEED = VOLofBASE * ADinBASE / 100
+                    ADneed = VOLofBASE * ADinBASE / 100
                 End If
 
                 If PrinNEED > 0 Then
@@ -97,11 +93,11 @@ Partial Public Class frmCalc
                     ' already brings. Example: 70% of 30 ml = 21, less 5 ml from the base, gives
                     ' 16 ml to add. If the base already brings more, nothing is added and the
                     ' surplus stays in the mix.
-                    GLYCERINneed2 = VOLinNEED * PrinNEED / 100 - GLYCERINneed
-                    If GLYCERINneed2 < 0 Then
-                        GLYCERINneed2 = 0
+                    PGneed2 = VOLinNEED * PrinNEED / 100 - PGneed
+                    If PGneed2 < 0 Then
+                        PGneed2 = 0
                     Else
-                        GLYCERINneed += GLYCERINneed2
+                        PGneed += PGneed2
                     End If
                 End If
 
@@ -116,21 +112,20 @@ Partial Public Class frmCalc
                 End If
 
                 If ADinNEED > 0 Then
-                    AdditivesNEED2 = VOLinNEED * ADinNEED / 100 - AdditivesNEED
-                    If AdditivesNEED2 < 0 Then
-                        AdditivesNEED2 = 0
+                    ADneed2 = VOLinNEED * ADinNEED / 100 - ADneed
+                    If ADneed2 < 0 Then
+                        ADneed2 = 0
                     Else
-                        AdditivesNEED += AdditivesNEED2
+                        ADneed += ADneed2
                     End If
                 End If
 
                 If ARinNEED > 0 Then
-                    AdditivesRASL = VOLinNEED * ARinNEED / 100
-                    AdditivesTOT = AdditivesRASL
+                    ARneed = VOLinNEED * ARinNEED / 100
                 End If
 
                 'ПОПРАВЛЯЕМ ОБЬЕМЫ
-                auxEXC = GLYCERINneed + VGneed + AdditivesNEED + AdditivesTOT - VOLinNEED
+                auxEXC = PGneed + VGneed + ADneed + ARneed - VOLinNEED
                 'если ИЗБЫТОК
                 If auxEXC > 0 Then
                     'если используется ВГ
@@ -140,9 +135,9 @@ Partial Public Class frmCalc
                         VGneed2 = VGneed2 - auxEXC
                         VGneed = VGneed - auxEXC
                         'ИНАЧЕ если используется ПГ
-                    ElseIf (GLYCERINneed2 > auxEXC) Then
-                        GLYCERINneed2 = GLYCERINneed2 - auxEXC
-                        GLYCERINneed = GLYCERINneed - auxEXC
+                    ElseIf (PGneed2 > auxEXC) Then
+                        PGneed2 = PGneed2 - auxEXC
+                        PGneed = PGneed - auxEXC
                     End If
                 ElseIf auxEXC < 0 Then
                     'если используется ВГ
@@ -150,8 +145,8 @@ Partial Public Class frmCalc
                         VGneed2 -= auxEXC
                         VGneed -= auxEXC
                     ElseIf PrinNEED > 0 Then
-                        GLYCERINneed2 -= auxEXC
-                        GLYCERINneed -= auxEXC
+                        PGneed2 -= auxEXC
+                        PGneed -= auxEXC
                     End If
                 End If
 
@@ -159,7 +154,7 @@ Partial Public Class frmCalc
 
                 ' This is the volume actually produced after the corrections. All real percentages
                 ' and the glass heights are shares of it, not of VOLinNEED.
-                VOLofNEED = GLYCERINneed + VGneed + AdditivesNEED + AdditivesTOT
+                VOLofNEED = PGneed + VGneed + ADneed + ARneed
                 Dim NICinNEEDreal As Double '% никотина в необходимой смеси реальное 
                 Dim PrinNEEDreal As Double 'в пропиленгликоле
                 Dim VGinNEEDreal As Double 'в ВГ
@@ -167,10 +162,10 @@ Partial Public Class frmCalc
                 ' Real strength is the nicotine carried by the base spread over the actual batch.
                 ' Example: 18 * 10 / 30 = 6.
                 NICinNEEDreal = (NICinBASE * VOLofBASE) / VOLofNEED
-                PrinNEEDreal = GLYCERINneed / VOLofNEED * 100
+                PrinNEEDreal = PGneed / VOLofNEED * 100
                 VGinNEEDreal = VGneed / VOLofNEED * 100
-                ADinNEEDreal = AdditivesNEED / VOLofNEED * 100
-                AdditinNEEDreal = AdditivesTOT / VOLofNEED * 100
+                ADinNEEDreal = ADneed / VOLofNEED * 100
+                ARinNEEDreal = ARneed / VOLofNEED * 100
 
                 ' This check comes before any output is written, so a non-positive drop rate
                 ' blanks every figure on the tab.
@@ -187,10 +182,10 @@ Partial Public Class frmCalc
                 auxDR_Base = Int(DropsinML * VOLofBASE)
                 ' Drops, costs and the glass layers use only the added amounts (the ...2 values).
                 ' The base already carries its own share of each component.
-                auxDR_Pr = Int(DropsinML * GLYCERINneed2)
+                auxDR_Pr = Int(DropsinML * PGneed2)
                 auxDR_Vg = Int(DropsinML * VGneed2)
-                auxDR_AD = Int(DropsinML * AdditivesNEED2)
-                auxDR_AR = Int(DropsinML * AdditivesTOT)
+                auxDR_AD = Int(DropsinML * ADneed2)
+                auxDR_AR = Int(DropsinML * ARneed)
 
                 Dim ClearPRICE_BASE As Double
                 Dim ClearPRICE_PG As Double
@@ -203,25 +198,25 @@ Partial Public Class frmCalc
                 ' still runs on a zero volume. With Double it yields Infinity instead of an error,
                 ' and IIf returns 0.
                 ClearPRICE_BASE = VOLofBASE * (IIf(BaseVOL = 0, 0, (BasePrice / BaseVOL)))
-                ClearPRICE_PG = GLYCERINneed2 * (IIf(PrVOL = 0, 0, PrPrice / PrVOL))
+                ClearPRICE_PG = PGneed2 * (IIf(PrVOL = 0, 0, PrPrice / PrVOL))
                 ClearPRICE_VG = VGneed2 * (IIf(VgVOL = 0, 0, VgPrice / VgVOL))
-                ClearPRICE_AD = AdditivesNEED2 * (IIf(ADVOL = 0, 0, ADPrice / ADVOL))
-                ClearPRICE_AR = AdditivesTOT * (IIf(ARVOL = 0, 0, ARPrice / ARVOL))
+                ClearPRICE_AD = ADneed2 * (IIf(ADVOL = 0, 0, ADPrice / ADVOL))
+                ClearPRICE_AR = ARneed * (IIf(ARVOL = 0, 0, ARPrice / ARVOL))
 
                 Dim totVOL_ML As Double
                 Dim totVOL_DR As Double
                 Dim totVOL_RUB As Double
 
                 ' This equals VOLofNEED only when the base's own shares sum to 100.
-                totVOL_ML = VOLofBASE + GLYCERINneed2 + VGneed2 + AdditivesNEED2 + AdditivesTOT
+                totVOL_ML = VOLofBASE + PGneed2 + VGneed2 + ADneed2 + ARneed
                 totVOL_DR = auxDR_Base + auxDR_Pr + auxDR_Vg + auxDR_AD + auxDR_AR
                 totVOL_RUB = ClearPRICE_BASE + ClearPRICE_PG + ClearPRICE_VG + ClearPRICE_AD + ClearPRICE_AR
 
                 ctlALG1_BASEtoOUTml.Text = Format(VOLofBASE, "# ##0.00")
-                ctlALG1_PGtoOUTml.Text = Format(GLYCERINneed2, "# ##0.00")
+                ctlALG1_PGtoOUTml.Text = Format(PGneed2, "# ##0.00")
                 ctlALG1_VGtoOUTml.Text = Format(VGneed2, "# ##0.00")
-                ctlALG1_ADtoOUTml.Text = Format(AdditivesNEED2, "# ##0.00")
-                ctlALG1_ARtoOUTml.Text = Format(AdditivesTOT, "# ##0.00")
+                ctlALG1_ADtoOUTml.Text = Format(ADneed2, "# ##0.00")
+                ctlALG1_ARtoOUTml.Text = Format(ARneed, "# ##0.00")
 
                 ctlALG1_BASEtoOUTdr.Text = auxDR_Base
                 ctlALG1_PGtoOUTdr.Text = auxDR_Pr
@@ -234,7 +229,7 @@ Partial Public Class frmCalc
                 ctlPGinOUT.Text = Format(PrinNEEDreal, "# ##0.00")
                 ctlVGinOUT.Text = Format(VGinNEEDreal, "# ##0.00")
                 ctlADinOUT.Text = Format(ADinNEEDreal, "# ##0.00")
-                ctlARinOUT.Text = Format(AdditinNEEDreal, "# ##0.00")
+                ctlARinOUT.Text = Format(ARinNEEDreal, "# ##0.00")
 
                 ctlALG1_BASE_RUB.Text = Format(ClearPRICE_BASE, "# ##0.00")
                 ctlALG1_PG_RUB.Text = Format(ClearPRICE_PG, "# ##0.00")
@@ -250,9 +245,8 @@ Partial Public Class frmCalc
                 '-----------------------------------------------------
 
                 Dim BorderMARGIN As Double = 1
-                Dim CellsTotalHeight As Double = 1
 
-                ' Layers stack upward from the bottom of the glass: base, PG, VG, additives,
+                ' Layers stack upward from the bottom of the glass: base, PG, VG, AD,
                 ' flavour. Each Top is the previous Top minus its own height. Doubles assigned to
                 ' the integer size properties are rounded, so the layers may not fill the glass
                 ' exactly.
@@ -275,7 +269,7 @@ Partial Public Class frmCalc
 
                 ctlRECT_PG.Width = ctlGLASS.Width - 2 * BorderMARGIN
                 ctlRECT_PG.Left = ctlGLASS.Left + BorderMARGIN
-                ctlRECT_PG.Height = ctlGLASS.Height * (GLYCERINneed2 / VOLofNEED)
+                ctlRECT_PG.Height = ctlGLASS.Height * (PGneed2 / VOLofNEED)
                 ctlRECT_PG.Top = ctlRECT_BASE1.Top - ctlRECT_PG.Height
 
                 ctlRECT_VG.Width = ctlGLASS.Width - 2 * BorderMARGIN
@@ -285,12 +279,12 @@ Partial Public Class frmCalc
 
                 ctlRECT_AD.Width = ctlGLASS.Width - 2 * BorderMARGIN
                 ctlRECT_AD.Left = ctlGLASS.Left + BorderMARGIN
-                ctlRECT_AD.Height = ctlGLASS.Height * (AdditivesNEED2 / VOLofNEED)
+                ctlRECT_AD.Height = ctlGLASS.Height * (ADneed2 / VOLofNEED)
                 ctlRECT_AD.Top = ctlRECT_VG.Top - ctlRECT_AD.Height
 
                 ctlRECT_AR.Width = ctlGLASS.Width - 2 * BorderMARGIN
                 ctlRECT_AR.Left = ctlGLASS.Left + BorderMARGIN
-                ctlRECT_AR.Height = ctlGLASS.Height * (AdditivesTOT / VOLofNEED)
+                ctlRECT_AR.Height = ctlGLASS.Height * (ARneed / VOLofNEED)
                 ctlRECT_AR.Top = ctlRECT_AD.Top - ctlRECT_AR.Height
 
                 '-----------------------------------------------------
@@ -381,11 +375,10 @@ ClearAlg1:
                     Then GoTo ClearAlg2
 
                 If ARinNEED > 0 Then
-                    AdditivesRASL = VOLinNEED * ARinNEED / 100
-                    AdditivesTOT = AdditivesRASL
+                    ARneed = VOLinNEED * ARinNEED / 100
                 End If
                 'из объема конечного продукта вычитаем объем добавки, для дальнейших расчетов
-                NICinNEED = NICinNEED * VOLinNEED / (VOLinNEED - AdditivesRASL)
+                NICinNEED = NICinNEED * VOLinNEED / (VOLinNEED - ARneed)
                 ' Raised this way, the target may reach the stronger base, and the mix cannot be made.
                 If (NICinNEED >= NICinBASE1) And (NICinNEED >= NICinBASE2) Then GoTo ClearAlg2
 
@@ -402,28 +395,28 @@ ClearAlg1:
                 ' The bases-only volume is split by the ratio. With 27 ml and 1 : 1.7, base 1 gets
                 ' 27 / 2.7 = 10 ml and base 2 gets 17 ml, and 18 * 10 / 30 = 6 in the finished
                 ' batch.
-                VOLofBASE1 = Base1 * (VOLinNEED - AdditivesTOT) / (Base1 + Base2)
-                VOLofBASE2 = Base2 * (VOLinNEED - AdditivesTOT) / (Base1 + Base2)
+                VOLofBASE1 = Base1 * (VOLinNEED - ARneed) / (Base1 + Base2)
+                VOLofBASE2 = Base2 * (VOLinNEED - ARneed) / (Base1 + Base2)
 
-                ' In this mode nothing is added separately. Glycol, glycerin and additives come
+                ' In this mode nothing is added separately. PG, VG and AD come
                 ' only from the two bases, weighted by their volumes.
-                GLYCERINneed = VOLofBASE1 * PrinBASE1 / 100 + VOLofBASE2 * PrinBASE2 / 100
+                PGneed = VOLofBASE1 * PrinBASE1 / 100 + VOLofBASE2 * PrinBASE2 / 100
                 VGneed = VOLofBASE1 * VGinBASE1 / 100 + VOLofBASE2 * VGinBASE2 / 100
-                AdditivesNEED = VOLofBASE1 * ADinBASE1 / 100 + VOLofBASE2 * ADinBASE2 / 100
+                ADneed = VOLofBASE1 * ADinBASE1 / 100 + VOLofBASE2 * ADinBASE2 / 100
 
                 Dim VOLofNEED As Double
 
-                VOLofNEED = GLYCERINneed + VGneed + AdditivesNEED + AdditivesTOT
+                VOLofNEED = PGneed + VGneed + ADneed + ARneed
                 Dim NICinNEEDreal As Double '% никотина в необходимой смеси реальное 
                 Dim PrinNEEDreal As Double 'в пропиленгликоле
                 Dim VGinNEEDreal As Double 'в ВГ
                 Dim ADinNEEDreal As Double 'в ароматах
                 ' Real strength combines the nicotine of both bases over the actual batch volume.
                 NICinNEEDreal = (NICinBASE1 * VOLofBASE1 + NICinBASE2 * VOLofBASE2) / VOLofNEED
-                PrinNEEDreal = GLYCERINneed / VOLofNEED * 100
+                PrinNEEDreal = PGneed / VOLofNEED * 100
                 VGinNEEDreal = VGneed / VOLofNEED * 100
-                ADinNEEDreal = AdditivesNEED / VOLofNEED * 100
-                AdditinNEEDreal = AdditivesTOT / VOLofNEED * 100
+                ADinNEEDreal = ADneed / VOLofNEED * 100
+                ARinNEEDreal = ARneed / VOLofNEED * 100
                 '---------------------------------------------------
 
                 If DropsinML <= 0 Then GoTo ClearAlg2
@@ -435,7 +428,7 @@ ClearAlg1:
 
                 auxDR_Base1 = Int(DropsinML * VOLofBASE1)
                 auxDR_Base2 = Int(DropsinML * VOLofBASE2)
-                auxDR_AR = Int(DropsinML * AdditivesTOT)
+                auxDR_AR = Int(DropsinML * ARneed)
 
                 Dim ClearPRICE_BASE1 As Double
                 Dim ClearPRICE_BASE2 As Double
@@ -443,21 +436,21 @@ ClearAlg1:
 
                 ClearPRICE_BASE1 = VOLofBASE1 * (IIf(Base1VOL = 0, 0, (Base1Price / Base1VOL)))
                 ClearPRICE_BASE2 = VOLofBASE2 * (IIf(Base2VOL = 0, 0, (Base2Price / Base2VOL)))
-                ClearPRICE_AR = AdditivesTOT * (IIf(ARVOL = 0, 0, ARPrice / ARVOL))
+                ClearPRICE_AR = ARneed * (IIf(ARVOL = 0, 0, ARPrice / ARVOL))
 
                 Dim totVOL_ML As Double
                 Dim totVOL_DR As Double
                 Dim totVOL_RUB As Double
 
-                ' The total has no separate PG, VG or additive volume, because those are already
+                ' The total has no separate PG, VG or AD volume, because those are already
                 ' inside the two bases.
-                totVOL_ML = VOLofBASE1 + VOLofBASE2 + AdditivesTOT
+                totVOL_ML = VOLofBASE1 + VOLofBASE2 + ARneed
                 totVOL_DR = auxDR_Base1 + auxDR_Base2 + auxDR_AR
                 totVOL_RUB = ClearPRICE_BASE1 + ClearPRICE_BASE2 + ClearPRICE_AR
 
                 ctlALG2_BASE1toOUTml.Text = Format(VOLofBASE1, "# ##0.00")
                 ctlALG2_BASE2toOUTml.Text = Format(VOLofBASE2, "# ##0.00")
-                ctlALG2_ARtoOUTml.Text = Format(AdditivesTOT, "# ##0.00")
+                ctlALG2_ARtoOUTml.Text = Format(ARneed, "# ##0.00")
 
                 ctlALG2_BASE1toOUTdr.Text = auxDR_Base1
                 ctlALG2_BASE2toOUTdr.Text = auxDR_Base2
@@ -468,7 +461,7 @@ ClearAlg1:
                 ctlPGinOUT.Text = Format(PrinNEEDreal, "# ##0.00")
                 ctlVGinOUT.Text = Format(VGinNEEDreal, "# ##0.00")
                 ctlADinOUT.Text = Format(ADinNEEDreal, "# ##0.00")
-                ctlARinOUT.Text = Format(AdditinNEEDreal, "# ##0.00")
+                ctlARinOUT.Text = Format(ARinNEEDreal, "# ##0.00")
 
                 ctlALG2_BASE1_RUB.Text = Format(ClearPRICE_BASE1, "# ##0.00")
                 ctlALG2_BASE2_RUB.Text = Format(ClearPRICE_BASE2, "# ##0.00")
@@ -482,7 +475,6 @@ ClearAlg1:
                 '-----------------------------------------------------
 
                 Dim BorderMARGIN As Double = 1
-                Dim CellsTotalHeight As Double = 1
 
                 ctlRECT_BASE1.Width = ctlGLASS.Width - 2 * BorderMARGIN
                 ctlRECT_BASE1.Left = ctlGLASS.Left + BorderMARGIN
@@ -495,7 +487,7 @@ ClearAlg1:
 
                 ctlRECT_BASE2.Width = ctlGLASS.Width - 2 * BorderMARGIN
                 ctlRECT_BASE2.Left = ctlGLASS.Left + BorderMARGIN
-                ' Base 2 sits directly on base 1. The PG, VG and additive layers are flattened,
+                ' Base 2 sits directly on base 1. The PG, VG and AD layers are flattened,
                 ' and flavour goes on top.
                 If VOLofBASE2 = 0 Then
                     ctlRECT_BASE2.Height = 0
@@ -521,7 +513,7 @@ ClearAlg1:
 
                 ctlRECT_AR.Width = ctlGLASS.Width - 2 * BorderMARGIN
                 ctlRECT_AR.Left = ctlGLASS.Left + BorderMARGIN
-                ctlRECT_AR.Height = ctlGLASS.Height * (AdditivesTOT / VOLofNEED)
+                ctlRECT_AR.Height = ctlGLASS.Height * (ARneed / VOLofNEED)
                 ctlRECT_AR.Top = ctlRECT_AD.Top - ctlRECT_AR.Height
 
                 '-----------------------------------------------------
