@@ -72,7 +72,7 @@ Partial Public Class frmCalc
         If Not (IsNumeric(ctlALG1_ADinBASE.Text)) Then ctlALG1_ADinBASE.Text = 10
     End Sub
     Private Sub ctlALG1_VGinBASE_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_VGinBASE.TextChanged
-        Dim dAllImBase As Double
+        Dim dAllInBase As Double
 
         ' While settings are being loaded, the fields are filled one at a time. Rebalancing
         ' part-way through would change the saved values.
@@ -87,22 +87,22 @@ Partial Public Class frmCalc
         If Not (IsNumeric(ctlALG1_VGinBASE.Text)) Then Exit Sub
         If Not (IsNumeric(ctlALG1_ADinBASE.Text)) Then Exit Sub
 
-        dAllImBase = CDbl(ctlALG1_PGinBASE.Text) + CDbl(ctlALG1_VGinBASE.Text) + CDbl(ctlALG1_ADinBASE.Text)
+        dAllInBase = CDbl(ctlALG1_PGinBASE.Text) + CDbl(ctlALG1_VGinBASE.Text) + CDbl(ctlALG1_ADinBASE.Text)
         ' The excess is taken from PG first, then AD, then VG, and only from a field that can
         ' absorb all of it. For example, PG 55, VG 50 and AD 10 add up to 115, so PG becomes 40.
         ' If no single field is large enough, the values stay as entered.
-        If dAllImBase > 100 Then
-            If CDbl(ctlALG1_PGinBASE.Text) >= (dAllImBase - 100) Then ctlALG1_PGinBASE.Text = CDbl(ctlALG1_PGinBASE.Text) - (dAllImBase - 100) : GoTo aa
-            If CDbl(ctlALG1_ADinBASE.Text) >= (dAllImBase - 100) Then ctlALG1_ADinBASE.Text = CDbl(ctlALG1_ADinBASE.Text) - (dAllImBase - 100) : GoTo aa
-            If CDbl(ctlALG1_VGinBASE.Text) >= (dAllImBase - 100) Then ctlALG1_VGinBASE.Text = CDbl(ctlALG1_VGinBASE.Text) - (dAllImBase - 100) : GoTo aa
+        If dAllInBase > 100 Then
+            If CDbl(ctlALG1_PGinBASE.Text) >= (dAllInBase - 100) Then ctlALG1_PGinBASE.Text = CDbl(ctlALG1_PGinBASE.Text) - (dAllInBase - 100) : GoTo Recalculate
+            If CDbl(ctlALG1_ADinBASE.Text) >= (dAllInBase - 100) Then ctlALG1_ADinBASE.Text = CDbl(ctlALG1_ADinBASE.Text) - (dAllInBase - 100) : GoTo Recalculate
+            If CDbl(ctlALG1_VGinBASE.Text) >= (dAllInBase - 100) Then ctlALG1_VGinBASE.Text = CDbl(ctlALG1_VGinBASE.Text) - (dAllInBase - 100) : GoTo Recalculate
         End If
         ' Any shortfall always goes to PG. For example, PG 50, VG 35 and AD 10 add up to 95, so PG
         ' becomes 55.
-        If dAllImBase < 100 Then
-            ctlALG1_PGinBASE.Text = CDbl(ctlALG1_PGinBASE.Text) + (100 - dAllImBase)
+        If dAllInBase < 100 Then
+            ctlALG1_PGinBASE.Text = CDbl(ctlALG1_PGinBASE.Text) + (100 - dAllInBase)
         End If
 
-aa:     CalcMe()
+Recalculate: CalcMe()
     End Sub
 
     Private Sub ctlALG1_VGinNEED_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_VGinNEED.Leave
@@ -113,7 +113,7 @@ aa:     CalcMe()
         If Not (IsNumeric(ctlALG1_ARinNEED.Text)) Then ctlALG1_ARinNEED.Text = 5
     End Sub
     Private Sub ctlALG1_VGinNEED_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_VGinNEED.TextChanged
-        Dim dAllImNeed As Double
+        Dim dAllInNeed As Double
 
         If blLoadINI = True Then Exit Sub
 
@@ -124,18 +124,18 @@ aa:     CalcMe()
         If Not (IsNumeric(ctlALG1_ADinNEED.Text)) Then Exit Sub
         If Not (IsNumeric(ctlALG1_ARinNEED.Text)) Then Exit Sub
 
-        dAllImNeed = CDbl(ctlALG1_PGinNEED.Text) + CDbl(ctlALG1_VGinNEED.Text) + CDbl(ctlALG1_ADinNEED.Text) + CDbl(ctlALG1_ARinNEED.Text)
+        dAllInNeed = CDbl(ctlALG1_PGinNEED.Text) + CDbl(ctlALG1_VGinNEED.Text) + CDbl(ctlALG1_ADinNEED.Text) + CDbl(ctlALG1_ARinNEED.Text)
         ' The same order applies: PG, then AD, then VG. The flavouring share is never changed to
         ' make the sum 100.
-        If dAllImNeed > 100 Then
-            If CDbl(ctlALG1_PGinNEED.Text) >= (dAllImNeed - 100) Then ctlALG1_PGinNEED.Text = CDbl(ctlALG1_PGinNEED.Text) - (dAllImNeed - 100) : GoTo aa
-            If CDbl(ctlALG1_ADinNEED.Text) >= (dAllImNeed - 100) Then ctlALG1_ADinNEED.Text = CDbl(ctlALG1_ADinNEED.Text) - (dAllImNeed - 100) : GoTo aa
-            If CDbl(ctlALG1_VGinNEED.Text) >= (dAllImNeed - 100) Then ctlALG1_VGinNEED.Text = CDbl(ctlALG1_VGinNEED.Text) - (dAllImNeed - 100) : GoTo aa
+        If dAllInNeed > 100 Then
+            If CDbl(ctlALG1_PGinNEED.Text) >= (dAllInNeed - 100) Then ctlALG1_PGinNEED.Text = CDbl(ctlALG1_PGinNEED.Text) - (dAllInNeed - 100) : GoTo Recalculate
+            If CDbl(ctlALG1_ADinNEED.Text) >= (dAllInNeed - 100) Then ctlALG1_ADinNEED.Text = CDbl(ctlALG1_ADinNEED.Text) - (dAllInNeed - 100) : GoTo Recalculate
+            If CDbl(ctlALG1_VGinNEED.Text) >= (dAllInNeed - 100) Then ctlALG1_VGinNEED.Text = CDbl(ctlALG1_VGinNEED.Text) - (dAllInNeed - 100) : GoTo Recalculate
         End If
-        If dAllImNeed < 100 Then
-            ctlALG1_PGinNEED.Text = CDbl(ctlALG1_PGinNEED.Text) + (100 - dAllImNeed)
+        If dAllInNeed < 100 Then
+            ctlALG1_PGinNEED.Text = CDbl(ctlALG1_PGinNEED.Text) + (100 - dAllInNeed)
         End If
-aa:     CalcMe()
+Recalculate: CalcMe()
     End Sub
 
     Private Sub ctlALG1_VOLinNEED_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctlALG1_VOLinNEED.Leave

@@ -303,15 +303,15 @@ Partial Public Class frmCalc
     ''' does.
     ''' </summary>
     Private Sub AddToList(ByRef ctl)
-        Dim ctlItem
+        Dim index
         Dim Key As Boolean = False
         Dim strList As String = ""
 
-        For ctlItem = 0 To ctl.Items.Count - 1
-            strList = strList & ctl.Items(ctlItem).ToString & ";"
+        For index = 0 To ctl.Items.Count - 1
+            strList = strList & ctl.Items(index).ToString & ";"
             ' Matching is by exact text, not by value. So "1.0" counts as new when "1" is present,
             ' and both show as "1" once SortList reformats them.
-            If ctl.Items(ctlItem).ToString = ctl.Text Then Key = True
+            If ctl.Items(index).ToString = ctl.Text Then Key = True
         Next
 
         If Key = False Then
@@ -336,15 +336,15 @@ Partial Public Class frmCalc
     ''' as INI_SaveToFile and INI_LoadFromFile need.
     ''' </summary>
     Private Sub DelFromList(ByRef ctl)
-        Dim ctlItem
+        Dim index
         Dim Key As Boolean = False
         Dim strList As String = ""
 
-        For ctlItem = 0 To ctl.Items.Count - 1
-            If ctl.Items(ctlItem).ToString = ctl.Text Then
+        For index = 0 To ctl.Items.Count - 1
+            If ctl.Items(index).ToString = ctl.Text Then
                 Key = True
             Else
-                strList = strList & ctl.Items(ctlItem).ToString & ";"
+                strList = strList & ctl.Items(index).ToString & ";"
             End If
         Next
 
@@ -367,10 +367,10 @@ Partial Public Class frmCalc
         Dim Filename As String = Application.ExecutablePath
         Dim strFileFolder As String = GetFromString_FileFolder(Filename)
         ' The settings file name is the executable name with its extension swapped for ".ini". For
-        ' "garviRio.exe", length 8 minus extension length 3 minus 1 leaves 4 characters, "garviRio", plus
+        ' "garviRio.exe", length 12 minus extension length 3 minus 1 leaves 8 characters, "garviRio", plus
         ' ".ini". The extra 1 removes the character before the extension.
         Dim strFileName As String = Mid(GetFromString_FileName(Filename), 1, Len(GetFromString_FileName(Filename)) - Len(GetFromString_FileExt(Filename)) - 1) & ".ini"
-        Dim strFileName2 As String = strFileFolder & "\" & strFileName
+        Dim strFilePath As String = strFileFolder & "\" & strFileName
 
         Dim FileSaveDialog As New SaveFileDialog()
         Dim strSaveName As String
@@ -383,7 +383,7 @@ Partial Public Class frmCalc
                 ' Settings are written first so the copied template holds the current values
                 ' rather than those of an earlier save.
                 INI_SaveToFile()
-                FileCopy(strFileName2, strSaveName)
+                FileCopy(strFilePath, strSaveName)
             End If
         End With
     End Sub
@@ -392,7 +392,7 @@ Partial Public Class frmCalc
         Dim Filename As String = Application.ExecutablePath
         Dim strFileFolder As String = GetFromString_FileFolder(Filename)
         Dim strFileName As String = Mid(GetFromString_FileName(Filename), 1, Len(GetFromString_FileName(Filename)) - Len(GetFromString_FileExt(Filename)) - 1) & ".ini"
-        Dim strFileName2 As String = strFileFolder & "\" & strFileName
+        Dim strFilePath As String = strFileFolder & "\" & strFileName
 
         Dim FileLoadDialog As New OpenFileDialog()
         Dim strLoadName As String
@@ -402,9 +402,9 @@ Partial Public Class frmCalc
             .RestoreDirectory = True
             If .ShowDialog() = DialogResult.OK Then
                 strLoadName = .FileName
-                ' The chosen template replaces the settings file strFileName2 before INI_LoadFromFile
+                ' The chosen template replaces the settings file strFilePath before INI_LoadFromFile
                 ' runs. CalcMe follows so the results match the loaded inputs.
-                FileCopy(strLoadName, strFileName2)
+                FileCopy(strLoadName, strFilePath)
                 INI_LoadFromFile()
                 CalcMe()
             End If
