@@ -2,7 +2,7 @@ Partial Public Class frmCalc
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-      Private Sub InitializeComponentPart6()
+      Private Sub InitializeFormLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCalc))
         '
         'lblLanguage

@@ -2,7 +2,7 @@ Partial Class frmCalc
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeGlassLayout()
         Me.Label149.Size = New System.Drawing.Size(10, 2)
         Me.Label149.TabIndex = 44
         '

@@ -5,7 +5,7 @@ Partial Class frmCalc
     'Для ее изменения используйте конструктор форм Windows Form.  
     'Не изменяйте ее в редакторе исходного кода.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeResultLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCalc))
         Me.lblALG1_ADtoOUTml.Size = New System.Drawing.Size(125, 13)
         Me.lblALG1_ADtoOUTml.TabIndex = 98
