@@ -304,17 +304,17 @@ Partial Public Class frmCalc
     ''' </summary>
     Private Sub AddToList(ByRef ctl)
         Dim index
-        Dim Key As Boolean = False
+        Dim Found As Boolean = False
         Dim strList As String = ""
 
         For index = 0 To ctl.Items.Count - 1
             strList = strList & ctl.Items(index).ToString & ";"
             ' Matching is by exact text, not by value. So "1.0" counts as new when "1" is present,
             ' and both show as "1" once SortList reformats them.
-            If ctl.Items(index).ToString = ctl.Text Then Key = True
+            If ctl.Items(index).ToString = ctl.Text Then Found = True
         Next
 
-        If Key = False Then
+        If Found = False Then
             ' strList already ends with ";" from the loop, so the new text goes straight on. With
             ' an empty list it becomes the only entry.
             strList = strList & ctl.Text
@@ -337,18 +337,18 @@ Partial Public Class frmCalc
     ''' </summary>
     Private Sub DelFromList(ByRef ctl)
         Dim index
-        Dim Key As Boolean = False
+        Dim Found As Boolean = False
         Dim strList As String = ""
 
         For index = 0 To ctl.Items.Count - 1
             If ctl.Items(index).ToString = ctl.Text Then
-                Key = True
+                Found = True
             Else
                 strList = strList & ctl.Items(index).ToString & ";"
             End If
         Next
 
-        If Key = True And strList <> "" Then
+        If Found = True And strList <> "" Then
             ' The loop's trailing ";" is dropped here because SortList appends its own.
             If Len(strList) <> 0 Then strList = Mid(strList, 1, Len(strList) - 1)
             strList = SortList(strList, ";")

@@ -92,7 +92,7 @@ Partial Public Class frmCalc
     ''' </summary>
     Public Sub INI_SaveToFile()
         Dim path As String, file As String
-        Dim all As String
+        Dim INIpath As String
         Dim i As Long
         Dim exePath As String
         exePath = System.Windows.Forms.Application.ExecutablePath
@@ -104,70 +104,70 @@ Partial Public Class frmCalc
         file = Mid$(GetFromString_FileName(exePath), 1, Len(GetFromString_FileName(exePath)) - Len(GetFromString_FileExt(exePath)) - 1) + ".ini"
         ' The settings file sits in the executable's folder and shares its base name. Writing
         ' therefore needs write access to that folder.
-        all = path + "\" + file
+        INIpath = path + "\" + file
 
         ' Each key is the control's own name, so renaming a control changes the key written to the
         ' file. Current texts go to the "Main" section, and full item lists go to the "List"
         ' section under the same key names.
-        INI_SetValue("Main", "ctlALG1_PGinBASE", ctlALG1_PGinBASE.Text, all)
-        INI_SetValue("Main", "ctlALG1_VGinBASE", ctlALG1_VGinBASE.Text, all)
-        INI_SetValue("Main", "ctlALG1_ADinBASE", ctlALG1_ADinBASE.Text, all)
-        INI_SetValue("Main", "ctlALG1_NICinBASE", ctlALG1_NICinBASE.Text, all)
+        INI_SetValue("Main", "ctlALG1_PGinBASE", ctlALG1_PGinBASE.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_VGinBASE", ctlALG1_VGinBASE.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_ADinBASE", ctlALG1_ADinBASE.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_NICinBASE", ctlALG1_NICinBASE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG1_BASE_VOL", ctlALG1_BASE_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG1_BASE_PRICE", ctlALG1_BASE_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG1_BASE_VOL", ctlALG1_BASE_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_BASE_PRICE", ctlALG1_BASE_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG1_PG_VOL", ctlALG1_PG_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG1_PG_PRICE", ctlALG1_PG_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG1_PG_VOL", ctlALG1_PG_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_PG_PRICE", ctlALG1_PG_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG1_VG_VOL", ctlALG1_VG_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG1_VG_PRICE", ctlALG1_VG_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG1_VG_VOL", ctlALG1_VG_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_VG_PRICE", ctlALG1_VG_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG1_AD_VOL", ctlALG1_AD_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG1_AD_PRICE", ctlALG1_AD_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG1_AD_VOL", ctlALG1_AD_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_AD_PRICE", ctlALG1_AD_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG1_AR_VOL", ctlALG1_AR_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG1_AR_PRICE", ctlALG1_AR_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG1_AR_VOL", ctlALG1_AR_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_AR_PRICE", ctlALG1_AR_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG1_DROPSinML", ctlALG1_DROPSinML.Text, all)
-        INI_SetValue("Main", "ctlALG1_NICinNEED", ctlALG1_NICinNEED.Text, all)
-        INI_SetValue("Main", "ctlALG1_PGinNEED", ctlALG1_PGinNEED.Text, all)
-        INI_SetValue("Main", "ctlALG1_VGinNEED", ctlALG1_VGinNEED.Text, all)
-        INI_SetValue("Main", "ctlALG1_ADinNEED", ctlALG1_ADinNEED.Text, all)
-        INI_SetValue("Main", "ctlALG1_ARinNEED", ctlALG1_ARinNEED.Text, all)
-        INI_SetValue("Main", "ctlALG1_VOLinNEED", ctlALG1_VOLinNEED.Text, all)
+        INI_SetValue("Main", "ctlALG1_DROPSinML", ctlALG1_DROPSinML.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_NICinNEED", ctlALG1_NICinNEED.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_PGinNEED", ctlALG1_PGinNEED.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_VGinNEED", ctlALG1_VGinNEED.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_ADinNEED", ctlALG1_ADinNEED.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_ARinNEED", ctlALG1_ARinNEED.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_VOLinNEED", ctlALG1_VOLinNEED.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG1_MLinDAY", ctlALG1_MLinDAY.Text, all)
-        INI_SetValue("Main", "ctlALG1_DAYS", ctlALG1_DAYS.Text, all)
+        INI_SetValue("Main", "ctlALG1_MLinDAY", ctlALG1_MLinDAY.Text, INIpath)
+        INI_SetValue("Main", "ctlALG1_DAYS", ctlALG1_DAYS.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG2_PGinBASE1", ctlALG2_PGinBASE1.Text, all)
-        INI_SetValue("Main", "ctlALG2_VGinBASE1", ctlALG2_VGinBASE1.Text, all)
-        INI_SetValue("Main", "ctlALG2_ADinBASE1", ctlALG2_ADinBASE1.Text, all)
-        INI_SetValue("Main", "ctlALG2_NICinBASE1", ctlALG2_NICinBASE1.Text, all)
+        INI_SetValue("Main", "ctlALG2_PGinBASE1", ctlALG2_PGinBASE1.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_VGinBASE1", ctlALG2_VGinBASE1.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_ADinBASE1", ctlALG2_ADinBASE1.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_NICinBASE1", ctlALG2_NICinBASE1.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG2_PGinBASE2", ctlALG2_PGinBASE2.Text, all)
-        INI_SetValue("Main", "ctlALG2_VGinBASE2", ctlALG2_VGinBASE2.Text, all)
-        INI_SetValue("Main", "ctlALG2_ADinBASE2", ctlALG2_ADinBASE2.Text, all)
-        INI_SetValue("Main", "ctlALG2_NICinBASE2", ctlALG2_NICinBASE2.Text, all)
+        INI_SetValue("Main", "ctlALG2_PGinBASE2", ctlALG2_PGinBASE2.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_VGinBASE2", ctlALG2_VGinBASE2.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_ADinBASE2", ctlALG2_ADinBASE2.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_NICinBASE2", ctlALG2_NICinBASE2.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG2_BASE1_VOL", ctlALG2_BASE1_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG2_BASE1_PRICE", ctlALG2_BASE1_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG2_BASE1_VOL", ctlALG2_BASE1_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_BASE1_PRICE", ctlALG2_BASE1_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG2_BASE2_VOL", ctlALG2_BASE2_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG2_BASE2_PRICE", ctlALG2_BASE2_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG2_BASE2_VOL", ctlALG2_BASE2_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_BASE2_PRICE", ctlALG2_BASE2_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG2_AR_VOL", ctlALG2_AR_VOL.Text, all)
-        INI_SetValue("Main", "ctlALG2_AR_PRICE", ctlALG2_AR_PRICE.Text, all)
+        INI_SetValue("Main", "ctlALG2_AR_VOL", ctlALG2_AR_VOL.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_AR_PRICE", ctlALG2_AR_PRICE.Text, INIpath)
 
-        INI_SetValue("Main", "ctlALG2_DROPSinML", ctlALG2_DROPSinML.Text, all)
-        INI_SetValue("Main", "ctlALG2_NICinNEED", ctlALG2_NICinNEED.Text, all)
-        INI_SetValue("Main", "ctlALG2_ARinNEED", ctlALG2_ARinNEED.Text, all)
-        INI_SetValue("Main", "ctlALG2_VOLinNEED", ctlALG2_VOLinNEED.Text, all)
+        INI_SetValue("Main", "ctlALG2_DROPSinML", ctlALG2_DROPSinML.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_NICinNEED", ctlALG2_NICinNEED.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_ARinNEED", ctlALG2_ARinNEED.Text, INIpath)
+        INI_SetValue("Main", "ctlALG2_VOLinNEED", ctlALG2_VOLinNEED.Text, INIpath)
 
         ' Language and currency each get their own section, separate from the calculation values
         ' in "Main".
-        INI_SetValue("Language", "ctlLanguage", ctlLanguage.Text, all)
-        INI_SetValue("Currency", "ctlCurrency", ctlCurrency.Text, all)
+        INI_SetValue("Language", "ctlLanguage", ctlLanguage.Text, INIpath)
+        INI_SetValue("Currency", "ctlCurrency", ctlCurrency.Text, INIpath)
 
         ' Items are joined with ";", so an item that contains ";" cannot be told apart from two
         ' separate items once saved. The order of the items is kept.
@@ -181,175 +181,175 @@ Partial Public Class frmCalc
         ' passed here is -1, which Mid$ rejects with an exception. Otherwise this drops the
         ' trailing ";" so "0;30;50;" is stored as "0;30;50".
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_PGinBASE", out, all)
+        INI_SetValue("List", "ctlALG1_PGinBASE", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_VGinBASE.Items.Count - 1
             out = out & ctlALG1_VGinBASE.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_VGinBASE", out, all)
+        INI_SetValue("List", "ctlALG1_VGinBASE", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_ADinBASE.Items.Count - 1
             out = out & ctlALG1_ADinBASE.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_ADinBASE", out, all)
+        INI_SetValue("List", "ctlALG1_ADinBASE", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_NICinBASE.Items.Count - 1
             out = out & ctlALG1_NICinBASE.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_NICinBASE", out, all)
+        INI_SetValue("List", "ctlALG1_NICinBASE", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_DROPSinML.Items.Count - 1
             out = out & ctlALG1_DROPSinML.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_DROPSinML", out, all)
+        INI_SetValue("List", "ctlALG1_DROPSinML", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_NICinNEED.Items.Count - 1
             out = out & ctlALG1_NICinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_NICinNEED", out, all)
+        INI_SetValue("List", "ctlALG1_NICinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_PGinNEED.Items.Count - 1
             out = out & ctlALG1_PGinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_PGinNEED", out, all)
+        INI_SetValue("List", "ctlALG1_PGinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_VGinNEED.Items.Count - 1
             out = out & ctlALG1_VGinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_VGinNEED", out, all)
+        INI_SetValue("List", "ctlALG1_VGinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_ADinNEED.Items.Count - 1
             out = out & ctlALG1_ADinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_ADinNEED", out, all)
+        INI_SetValue("List", "ctlALG1_ADinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_ARinNEED.Items.Count - 1
             out = out & ctlALG1_ARinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_ARinNEED", out, all)
+        INI_SetValue("List", "ctlALG1_ARinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_VOLinNEED.Items.Count - 1
             out = out & ctlALG1_VOLinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_VOLinNEED", out, all)
+        INI_SetValue("List", "ctlALG1_VOLinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_MLinDAY.Items.Count - 1
             out = out & ctlALG1_MLinDAY.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_MLinDAY", out, all)
+        INI_SetValue("List", "ctlALG1_MLinDAY", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG1_DAYS.Items.Count - 1
             out = out & ctlALG1_DAYS.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG1_DAYS", out, all)
+        INI_SetValue("List", "ctlALG1_DAYS", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_PGinBASE1.Items.Count - 1
             out = out & ctlALG2_PGinBASE1.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_PGinBASE1", out, all)
+        INI_SetValue("List", "ctlALG2_PGinBASE1", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_VGinBASE1.Items.Count - 1
             out = out & ctlALG2_VGinBASE1.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_VGinBASE1", out, all)
+        INI_SetValue("List", "ctlALG2_VGinBASE1", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_ADinBASE1.Items.Count - 1
             out = out & ctlALG2_ADinBASE1.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_ADinBASE1", out, all)
+        INI_SetValue("List", "ctlALG2_ADinBASE1", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_NICinBASE1.Items.Count - 1
             out = out & ctlALG2_NICinBASE1.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_NICinBASE1", out, all)
+        INI_SetValue("List", "ctlALG2_NICinBASE1", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_PGinBASE2.Items.Count - 1
             out = out & ctlALG2_PGinBASE2.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_PGinBASE2", out, all)
+        INI_SetValue("List", "ctlALG2_PGinBASE2", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_VGinBASE2.Items.Count - 1
             out = out & ctlALG2_VGinBASE2.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_VGinBASE2", out, all)
+        INI_SetValue("List", "ctlALG2_VGinBASE2", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_ADinBASE2.Items.Count - 1
             out = out & ctlALG2_ADinBASE2.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_ADinBASE2", out, all)
+        INI_SetValue("List", "ctlALG2_ADinBASE2", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_NICinBASE2.Items.Count - 1
             out = out & ctlALG2_NICinBASE2.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_NICinBASE2", out, all)
+        INI_SetValue("List", "ctlALG2_NICinBASE2", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_DROPSinML.Items.Count - 1
             out = out & ctlALG2_DROPSinML.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_DROPSinML", out, all)
+        INI_SetValue("List", "ctlALG2_DROPSinML", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_NICinNEED.Items.Count - 1
             out = out & ctlALG2_NICinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_NICinNEED", out, all)
+        INI_SetValue("List", "ctlALG2_NICinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_ARinNEED.Items.Count - 1
             out = out & ctlALG2_ARinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_ARinNEED", out, all)
+        INI_SetValue("List", "ctlALG2_ARinNEED", out, INIpath)
 
         out = ""
         For i = 0 To ctlALG2_VOLinNEED.Items.Count - 1
             out = out & ctlALG2_VOLinNEED.Items(CInt(i)).ToString & ";"
         Next
         out = Mid$(out, 1, Len(out) - 1)
-        INI_SetValue("List", "ctlALG2_VOLinNEED", out, all)
+        INI_SetValue("List", "ctlALG2_VOLinNEED", out, INIpath)
 
     End Sub
 
